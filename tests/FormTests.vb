@@ -1,4 +1,6 @@
+Imports System.IO
 Imports System.Reflection
+Imports CSDVDCDBurner
 Imports CSDVDCDBurnerExampleVB
 Imports Xunit
 
@@ -53,6 +55,24 @@ Public Class FormTests
         Return sShown
     End Function
 
+    ''' <summary>Chooses a new file in the Add Files dialog and returns its path.</summary>
+    Private Function AddFile(ByVal sName As String) As String
+        ' A folder of text files only: Mono's file view deadlocks on Open while it draws thumbnails of images.
+        Dim sFolder As String = Path.Combine(Path.GetTempPath(), "burner-tests")
+        Dim sPath As String = Path.Combine(sFolder, sName)
+        Directory.CreateDirectory(sFolder)
+        File.WriteAllText(sPath, "")
+        form.OpenFileDialog1.InitialDirectory = sFolder
+        form.OpenFileDialog1.FileName = sPath
+        Click("btnAddFiles")
+        Return sPath
+    End Function
+
+    ''' <summary>The component's own list of items to burn.</summary>
+    Private Function ComponentItems() As List(Of String)
+        Return CType(GetType(DVDCDBurner).GetField("items", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form.DvdcdBurner1), List(Of String))
+    End Function
+
     <Fact>
     Public Sub Start_ListsTheDrivesInOrder_FirstSelected_VerificationNo()
         Dim comboDrives As ComboBox = Find(Of ComboBox)("comboDrives")
@@ -96,5 +116,66 @@ Public Class FormTests
     Public Sub Capability_ShowsTheSelectedDrivesCapability()
         Find(Of ComboBox)("comboDrives").SelectedIndex = 1
         Assert.Equal("CD-R, CD-RW", Click("btnCapability"))
+    End Sub
+
+    <Fact>
+    Public Sub AddFiles_AddsToComponentAndList_LastSelected()
+        Dim sPaths() As String = {AddFile("a.txt"), AddFile("b.txt")}
+        Dim lstItems As ListBox = Find(Of ListBox)("lstItems")
+        Assert.Equal(sPaths, lstItems.Items.Cast(Of String)())
+        Assert.Equal(1, lstItems.SelectedIndex)
+        Assert.Equal(sPaths, ComponentItems())
+    End Sub
+
+    <Fact>
+    Public Sub AddDir_AddsThePathWithTrailingBackslash_Selected()
+        form.FolderBrowserDialog1.SelectedPath = "/tmp"
+        Click("btnAddDir")
+        Assert.Equal("/tmp\", Find(Of ListBox)("lstItems").SelectedItem)
+        Assert.Equal({"/tmp\"}, ComponentItems())
+    End Sub
+
+    <Fact>
+    Public Sub Remove_AsksAndTakesTheItemOnYesOnly()
+        Dim lstItems As ListBox = Find(Of ListBox)("lstItems")
+        Dim sPath As String = AddFile("a.txt")
+        lstItems.ClearSelected()
+        Assert.Null(Click("btnRemove"))
+        lstItems.SelectedIndex = 0
+        Assert.Equal("Remove " & sPath & " ?", Click("btnRemove", DialogResult.No))
+        Assert.Equal({sPath}, ComponentItems())
+        Click("btnRemove", DialogResult.Yes)
+        Assert.Empty(lstItems.Items)
+        Assert.Empty(ComponentItems())
+    End Sub
+
+    <Fact>
+    Public Sub Clear_EmptiesComponentAndList()
+        AddFile("a.txt")
+        Click("btnClear")
+        Assert.Empty(Find(Of ListBox)("lstItems").Items)
+        Assert.Empty(ComponentItems())
+    End Sub
+
+    <Fact>
+    Public Sub Burn_EmptyList_SaysSoAndLeavesTheComponentAlone()
+        Assert.Equal("The items list is empty", Click("btnBurn"))
+        Assert.Equal("...", Find(Of Label)("lblStatus").Text)
+    End Sub
+
+    <Fact>
+    Public Sub Burn_ShowsPreparingThenTheLicenceRefusal()
+        Dim shown As New List(Of String)
+        Dim lblStatus As Label = Find(Of Label)("lblStatus")
+        AddHandler lblStatus.TextChanged, Sub() shown.Add(lblStatus.Text)
+        AddFile("a.txt")
+        Click("btnBurn")
+        Assert.Equal({"Preparing... Please wait", NotRegistered}, shown)
+    End Sub
+
+    <Fact>
+    Public Sub Cancel_WithNoBurnRunning_ChangesNothing()
+        Assert.Null(Click("btnCancel"))
+        Assert.Equal("...", Find(Of Label)("lblStatus").Text)
     End Sub
 End Class
