@@ -41,7 +41,7 @@ Public Class FormTests
                         sShown = If(oText Is Nothing, oForm.Text, CStr(oText.GetValue(oForm)))
                         If answer = DialogResult.OK AndAlso oForm.AcceptButton IsNot Nothing Then
                             ' Mono's file dialog takes the chosen file only through its own Open button.
-                            CType(oForm.AcceptButton, Button).PerformClick()
+                            oForm.AcceptButton.PerformClick()
                         Else
                             oForm.DialogResult = answer
                         End If
