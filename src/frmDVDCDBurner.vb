@@ -102,7 +102,7 @@ Public Class frmDVDCDBurner
         MessageBox.Show(DvdcdBurner1.DrivesInfo(comboDrives.SelectedIndex).Capability)
     End Sub
 
-    Private Sub AddToStatus(ByVal sStr As [String])
+    Private Sub AddToStatus(ByVal sStr As String)
         ' Surrounding whitespace in component messages is trimmed before display.
         lblStatus.Text = sStr.Trim()
     End Sub
