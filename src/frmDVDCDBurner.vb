@@ -120,8 +120,8 @@ Public Class frmDVDCDBurner
     End Sub
 
     Private Sub DvdcdBurner1_BurnFinalizing() Handles DvdcdBurner1.BurnFinalizing
-        ' Fills the bar to its default Maximum of 100 whatever the last BurnProgress value was.
-        prgProgress.Value = 100
+        ' Fills the bar to its Maximum whatever the last BurnProgress value was.
+        prgProgress.Value = prgProgress.Maximum
     End Sub
 
     Private Sub DvdcdBurner1_BurnFinished() Handles DvdcdBurner1.BurnFinished
