@@ -95,7 +95,7 @@ Public Class frmDVDCDBurner
 
     Private Sub btnMediaSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMediaSize.Click
         ' For a size of 4700000000 the text ends in " (4700000000 bytes)".
-        lblMedia.Text = DvdcdBurner1.MediaSizeString(comboDrives.SelectedIndex) & " (" & CStr(DvdcdBurner1.MediaSize(comboDrives.SelectedIndex)) & " bytes)"
+        lblMedia.Text = DvdcdBurner1.MediaSizeString(comboDrives.SelectedIndex) & " (" & DvdcdBurner1.MediaSize(comboDrives.SelectedIndex) & " bytes)"
     End Sub
 
     Private Sub btnCapability_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCapability.Click
